@@ -449,7 +449,7 @@ Partial Class Form2
             Me.lblCaution.Text = "Stresses not within limits even at 30 km/h !"
             Me.lblCaution.ForeColor = Color.Red
         ElseIf strFit = "Y" And sngV = 30 Then
-            intPress = MsgBox("Stresses within Limits at 30 km/h !", , "Rail Stresses")
+            Me.lblCaution.Text = "Stresses within Limits at 30 km/h !"
         End If
 
     End Sub
