@@ -26,6 +26,15 @@ Public Class Form3Tests
         Return frm
     End Function
 
+    ''' <summary>Two 16 t axles 250 apart on 60Kg, LWR, 100 km/h; "No" to the question and 0.6 typed; computed.</summary>
+    Private Shared Function ComputedWithTypedFactor() As Form3
+        Dim frm = ShownForm("Test wagon", "60Kg", "LWR", "100", "60", "16", "", "16", "250")
+        ClickAnswering(frm.btnSf, "No")
+        frm.txtSF.Text = "0.6"
+        ClickAnswering(frm.btnCompute)
+        Return frm
+    End Function
+
     ''' <summary>Job 11: Enter adds each axle to the grid and moves on; Over ends the entry.</summary>
     <Fact>
     Public Sub AxlesAreEnteredIntoTheGridUntilOver()
@@ -67,11 +76,8 @@ Public Class Form3Tests
             AssertShown(15.776, frm.txtstrH15)
             AssertShown(14.019, frm.txtstrF15)
         End Using
-        Using frm = ShownForm("Test wagon", "60Kg", "LWR", "100", "60", "16", "", "16", "250")
-            ClickAnswering(frm.btnSf, "No")
+        Using frm = ComputedWithTypedFactor()
             Assert.True(frm.txtSF.Visible And Not frm.txtSF.ReadOnly And Not frm.cbo6.Visible)
-            frm.txtSF.Text = "0.6"
-            ClickAnswering(frm.btnCompute)
             AssertShown(15.776, frm.txtstrH15)
         End Using
         Using frm As New Form3()
@@ -154,10 +160,7 @@ Public Class Form3Tests
     ''' <summary>Job 15: Reset clears the grid to one row, restarts axle entry at 1 and disables Compute.</summary>
     <Fact>
     Public Sub ResetClearsAxlesAndResults()
-        Using frm = ShownForm("Test wagon", "60Kg", "LWR", "100", "60", "16", "", "16", "250")
-            ClickAnswering(frm.btnSf, "No")
-            frm.txtSF.Text = "0.6"
-            ClickAnswering(frm.btnCompute)
+        Using frm = ComputedWithTypedFactor()
             frm.btnReset.PerformClick()
             Assert.Equal(1, frm.Grid1.RowCount)
             Assert.Equal("1", frm.txtAN.Text)
@@ -172,10 +175,7 @@ Public Class Form3Tests
     ''' <summary>Job 15: Print after a compute prints the captured form to the chosen (PDF) printer.</summary>
     <Fact>
     Public Sub PrintMakesPdf()
-        Using frm = ShownForm("Test wagon", "60Kg", "LWR", "100", "60", "16", "", "16", "250")
-            ClickAnswering(frm.btnSf, "No")
-            frm.txtSF.Text = "0.6"
-            ClickAnswering(frm.btnCompute)
+        Using frm = ComputedWithTypedFactor()
             AssertPrintsPdf(frm.btnPrint)
         End Using
     End Sub
