@@ -92,9 +92,9 @@ Partial Class Form2
             intP1 = MsgBox("Give Speed!", , "Speed  not selected")
             Return
         End If
-        ' "Rail Section" is the placeholder Text set in the designer and by Reset. At least one of
-        ' the two section boxes must differ from it.
-        If Cbo21.Text = "Rail Section" And Cbo22.Text = "Rail Section" Then
+        ' "Rail Section" is the placeholder Text set in the designer and by Reset. The section box
+        ' of the chosen gauge, or with no gauge chosen either box, must differ from it.
+        If (Cbo21.Text = "Rail Section" And Not RB2.Checked) Or (Cbo22.Text = "Rail Section" And Not RB1.Checked) Then
             intP2 = MsgBox("Give Rail Section!", , "Rail Section  not selected")
             Return
         End If
@@ -109,8 +109,8 @@ Partial Class Form2
             strRS = CboRSM.Text
         End If
         Call Calculations()
-        ' Calculations sets intP3 only when sleeper spacing is missing. MsgBox with the default
-        ' button returns OK, which is 1.
+        ' Calculations sets intP3 only when sleeper spacing, the rolling stock or a speed in its
+        ' impact table is missing. MsgBox with the default button returns OK, which is 1.
         If intP3 = 1 Then Return
         ' Reached only after a completed calculation; Reset undoes this lock.
         btnPrint.Enabled = True
@@ -138,8 +138,9 @@ Partial Class Form2
     ''' </summary>
     Private Sub Calculations()
         ' The label is hidden only after the user clicked it to choose a wear. Its visibility
-        ' therefore decides between CboWear and the default 5%.
-        If lblRailCond.Visible = False Then
+        ' therefore decides between CboWear and the default 5%, which also stands while CboWear
+        ' holds no number.
+        If lblRailCond.Visible = False And Val(CboWear.Text) <> 0 Then
             sngPER = Val(CboWear.Text)
         Else
             sngPER = 5
@@ -189,9 +190,23 @@ Partial Class Form2
         ' lengths in cm.
         sngE = 2110000
 
-        ' Both must run before sngB1, sngB2 and sngSF are used below.
+        ' Both must run before sngB1, sngB2 and sngSF are used below. A stock name that matches no
+        ' case leaves no axles, and the slots its table does not fill read 0, rather than keeping
+        ' an earlier stock's values.
+        intN = 0
+        ReDim sngSF(30)
         Rail_sec_Properties()
         Rolling_Stock_Details()
+        If intN = 0 Then
+            intP3 = MsgBox("Give Rolling Stock!", , "Rolling Stock not selected")
+            Return
+        End If
+        ' Slots 1 to 30 hold speeds above 27.5 up to 177.5 km/h (CInt rounds halves to even); a
+        ' speed outside them or the stock's table, or text with no number, has no impact factor.
+        If sngV <= 27.5 OrElse sngV > 177.5 OrElse sngSF(CInt((sngV / 5) - 5)) = 0 Then
+            intP3 = MsgBox("Give Speed within the Impact Factor table!", , "Speed out of range")
+            Return
+        End If
 
         ' Fourth root of sngUI / (4 · E · IXX). Example: sngUI 75 and IXX 1440 give 75 /
         ' 1.21536e10 = 6.17e-9, so sngB1 ≈ 0.00886.
@@ -423,17 +438,18 @@ Partial Class Form2
                 ' step down without asking again.
                 strY2 = InputBox("Do You want to check for Reduced Speed  Y/N", "RailStresses not within Permissible limits", "Y")
             End If
-            ' Stops at a fit, or once 30 km/h has been checked.
-            If strFit = "Y" Or sngV = 30 Then strY2 = "N"
+            ' Stops at a fit, or once 30 km/h (or a lower speed typed) has been checked. A step
+            ' never goes below 30, so a speed that is not a multiple of 5 also ends at 30.
+            If strFit = "Y" Or sngV <= 30 Then strY2 = "N"
             'And ask for reduced speed !
-            If strY2 = "Y" Then sngV = sngV - 5
+            If strY2 = "Y" Then sngV = Math.Max(sngV - 5, 30)
             ' Pass counter; any value above 0 routes results to panel 2.
             intK12 = intK12 + 1
             'Repeat Calculations for following above Conditions
         Loop
         ' sngV now holds the last speed checked, so a fit above 30 is the highest fitting speed in
-        ' 5 km/h steps. A failing result above 30 km/h, where the retry was declined, matches none
-        ' of these branches.
+        ' 5 km/h steps. A failing result above 30 km/h, where the retry was declined, and a result
+        ' at a speed typed below 30 match none of these branches.
         If strFit = "Y" And sngV > 30 Then
             intPress = MsgBox("Stresses within limits", MsgBoxStyle.Information, "Rail Stresses")
         ElseIf strFit = "N" And sngV = 30 Then
@@ -458,9 +474,8 @@ Partial Class Form2
     ''' sngPER is set.
     ''' </summary>
     Private Sub Rail_sec_Properties()
-        ' Tests the radio captions, not Checked, so this branch and the MG one below both run. The
-        ' MG one wins whenever Cbo22 holds a matching section.
-        If RB1.Text = "BG" Then
+        ' Only the chosen gauge's branch runs, so a section left in the other gauge's box is not used.
+        If RB1.Checked = True And RB1.Text = "BG" Then
             If cbo21.Text = "90R" Then
                 ' 90R has one set of values, so the wear choice is cleared and hidden and does not
                 ' affect the result.
@@ -594,7 +609,7 @@ Partial Class Form2
                 End Select
             End If
         End If
-        If RB2.Text = "MG" Then
+        If RB2.Checked = True And RB2.Text = "MG" Then
             If CBO22.Text = "60R" Then
                 sngIXX = 609.111
                 sngZT = 103.824
@@ -992,11 +1007,11 @@ Partial Class Form2
                 Case "BOXN"
                     intN = 4
                     sngAld = 22.9
-                    ' Asked once per Compute, since this runs before the retry loop. Anything
-                    ' other than exactly "NO" goes through Val, so Cancel's empty reply gives 0 t
-                    ' on every axle.
+                    ' Asked once per Compute, since this runs before the retry loop. Only a reply
+                    ' with a leading number above 0 changes the load; "NO", Cancel's empty reply
+                    ' or other text keeps 22.9 t.
                     strAld = InputBox("BOXN Wagon Default axle load is 22.9 tonnes! Give Revised Value if you desire to change it", "Change axle load?", "NO")
-                    If strAld <> "NO" Then
+                    If Val(strAld) > 0 Then
                         sngAld = Val(strAld)
                     End If
                     For intI = 1 To 4
@@ -1110,6 +1125,22 @@ Partial Class Form2
                     sngX(4) = 502.95
                     sngX(5) = 640.1
                     sngX(6) = 899.2
+                    ' Steam locomotives share a table (WP and WG both use SF2), so YG takes YP's.
+                    sngSF(1) = 0.44
+                    sngSF(2) = 0.47
+                    sngSF(3) = 0.48
+                    sngSF(4) = 0.5
+                    sngSF(5) = 0.53
+                    sngSF(6) = 0.55
+                    sngSF(7) = 0.58
+                    sngSF(8) = 0.6
+                    sngSF(9) = 0.64
+                    sngSF(10) = 0.67
+                    sngSF(11) = 0.7
+                    sngSF(12) = 0.75
+                    sngSF(13) = 0.8
+                    sngSF(14) = 0.85
+                    sngSF(15) = 0.92
 
             End Select
         End If
@@ -1275,6 +1306,7 @@ Partial Class Form2
         intP2 = 0
         intP3 = 0
         Me.lblCaution.Text = " "
+        Me.lblCaution.ForeColor = Color.Blue
         Me.txtV2.Text = " "
         Me.txtIF2.Text = " "
         Me.txtV1.Text = " "
@@ -1355,17 +1387,22 @@ Partial Class Form2
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         CaptureScreen()
         PDG1.PrinterSettings = PrintDocument1.PrinterSettings
-        If (PDG1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then PrintDocument1.PrinterSettings = PDG1.PrinterSettings
-        PrintDocument1.Print()
+        If (PDG1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
+            PrintDocument1.PrinterSettings = PDG1.PrinterSettings
+            PrintDocument1.Print()
+        End If
     End Sub
     Private Sub CaptureScreen()
         Dim mygraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If memoryimage IsNot Nothing Then memoryimage.Dispose()
         memoryimage = New Bitmap(s.Width, s.Height, mygraphics)
         Dim memorygraphics As Graphics = Graphics.FromImage(memoryimage)
         ' Copies the screen area where the form sits, so anything overlapping it at that moment is
         ' copied too.
         memorygraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memorygraphics.Dispose()
+        mygraphics.Dispose()
     End Sub
     Private Sub printDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Drawn at the page origin at capture size, on a single page.

@@ -92,12 +92,14 @@ Public Class Form3
     End Sub
 
     Private Sub btnEnter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnter.Click
-        ' txtAN starts at "1", so axles are stored from index 1. The arrays hold at most 20.
+        ' txtAN starts at "1", so axles are stored from index 1. The arrays hold at most 20, so
+        ' Enter is disabled once the 20th is in.
         intN = Val(txtAN.Text)
         sngAL(intN) = Val(txtAL.Text)
         sngX(intN) = Val(txtAS.Text)
         Grid1.Rows.Add(intN, sngAL(intN), sngX(intN))
         intN = intN + 1
+        If intN > 20 Then btnEnter.Enabled = False
         ' Axle 1 is the origin at spacing 0. Spacing becomes editable only from axle 2.
         If intN > 1 Then txtAS.ReadOnly = False
 
@@ -148,9 +150,9 @@ Public Class Form3
     End Sub
 
     Private Sub Calculations()
-        ' While lblRailCond is showing, wear is fixed at 5%. Clicking it hides the label and lets
-        ' cboWear supply 6 to 10.
-        If Not lblRailCond.Visible Then
+        ' While lblRailCond is showing, or cboWear holds no number, wear is fixed at 5%. Clicking it
+        ' hides the label and lets cboWear supply 6 to 10.
+        If Not lblRailCond.Visible And Val(cboWear.Text) <> 0 Then
             sngPER = Val(cboWear.Text)
         Else
             sngPER = 5.0
@@ -212,6 +214,8 @@ Public Class Form3
         ' stock tables, so the cbo6 choice replaces the name typed in txtStock for the Select
         ' Case.
         If intP6 = 6 Then strRS = cbo6.Text
+        ' Cleared so the slots the chosen table does not fill read 0, not an earlier table's factor.
+        ReDim sngSF(35)
         Select Case strRS
 
             Case "Bogie Freight Stock" : Call SF3()
@@ -226,8 +230,13 @@ Public Class Form3
 
         If intP6 = 6 Then
             ' The table index is speed/5 − 5, so 100 km/h reads sngSF(15) and 50 km/h reads
-            ' sngSF(5). VB rounds the Single result to the nearest integer, and it must stay
-            ' within 0 to 35.
+            ' sngSF(5). VB rounds the Single result to the nearest integer (halves to even), so
+            ' slots 1 to 35 hold speeds above 27.5 and below 202.5; a speed outside them or the
+            ' class's table has no factor.
+            If sngV <= 27.5 OrElse sngV >= 202.5 OrElse sngSF((sngV / 5) - 5) = 0 Then
+                intP5 = MsgBox("Give Speed within the Speed factor table!", MsgBoxStyle.OkOnly, "Speed factor not found")
+                Exit Sub
+            End If
             sngIF = sngSF((sngV / 5) - 5)
             txtSF.Text = Format((sngIF), "#.###")
             txtSF.Visible = True
@@ -359,7 +368,8 @@ Public Class Form3
         txtstrF15.Text = Format((sngBOTSTF), "###.##")
 
         ' A stress equal to the limit fails because the test is >=. If none of the six track and
-        ' UTS pairs match, strFit keeps its value from the previous computation.
+        ' UTS pairs match, no verdict is shown.
+        strFit = ""
         If strTRTY = "FREE" And strUTS = "72" Then
             If sngTOPSTF >= 30 Or sngBOTSTF >= 30 Then strFit = "N" Else strFit = "Y"
         End If
@@ -434,6 +444,8 @@ Public Class Form3
         cboWear.Text = "wear %"
         btnSf.Text = "Speed Factor?"
         txtSF.Visible = True
+        ' A Yes given on BG no longer holds: the typed factor is used until the question is asked again.
+        intP6 = 0
         txtG.Text = "Meter Gauge"
     End Sub
 
@@ -507,10 +519,10 @@ Public Class Form3
         intP5 = 0
         intP6 = 0
         lblCaution.Text = " "
-        txtV.Text = " "
+        txtV.Text = ""
         txtV1.Text = " "
         txtIF1.Text = " "
-        txtStock.Text = " "
+        txtStock.Text = ""
         txtSF.Text = " "
         txtSF.Visible = False
         txtSpacing.Text = ""
@@ -597,18 +609,21 @@ Public Class Form3
         PDG1.PrinterSettings = Me.PrintDocument1.PrinterSettings
         If PDG1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PDG1.PrinterSettings
+            PrintDocument1.Print()
         End If
-        PrintDocument1.Print()
     End Sub
 
     Private Sub CaptureScreen()
         Dim myGraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If Memoryimage IsNot Nothing Then Memoryimage.Dispose()
         Memoryimage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(Memoryimage)
         ' This copies the screen area under the form at its current position and size. Anything
         ' covering the form is copied too.
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
 
     Private Sub printDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage

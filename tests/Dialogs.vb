@@ -78,10 +78,15 @@ Public Module UserActions
     End Sub
 
     ''' <summary>
-    ''' Clicks Print, accepts the print dialog with the default printer (cups-pdf, from the
-    ''' README's install step), and waits for the new PDF in ~/PDF.
+    ''' Clicks Print and cancels the print dialog: nothing is printed. Clicks it again, accepts the
+    ''' dialog with the default printer (cups-pdf, from the README's install step), and waits for
+    ''' the new PDF in ~/PDF.
     ''' </summary>
-    Public Sub AssertPrintsPdf(ByVal btnPrint As Button)
+    Public Sub AssertPrintsPdf(ByVal btnPrint As Button, ByVal docPrint As Printing.PrintDocument)
+        Dim intStarted = 0
+        AddHandler docPrint.BeginPrint, Sub() intStarted += 1
+        ClickAnswering(btnPrint, "Cancel")
+        Assert.Equal(0, intStarted)
         Dim strFolder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         IO.Directory.CreateDirectory(strFolder)
         Dim intBefore = IO.Directory.GetFiles(strFolder, "*.pdf").Length

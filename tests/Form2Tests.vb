@@ -46,7 +46,10 @@ Public Class Form2Tests
         End Using
     End Sub
 
-    ''' <summary>Job 3: a chosen wear sets the 60Kg values; 90R has one set and hides the choice.</summary>
+    ''' <summary>
+    ''' Job 3: a chosen wear sets the 60Kg values; 90R has one set and hides the choice, and a 75R
+    ''' chosen on MG before going back to BG does not replace it.
+    ''' </summary>
     <Fact>
     Public Sub RailWearSetsSectionValuesAnd90RHidesIt()
         Using frm = ShownForm("WDM2(18.8t axle load)", "60Kg", "LWR", "90", "2.Concrete 1540 per km", "100")
@@ -59,6 +62,9 @@ Public Class Form2Tests
             AssertShown(15.639, frm.txtstrF15)
         End Using
         Using frm = ShownForm("WDM2(18.8t axle load)", "90R", "LWR", "90", "2.Concrete 1540 per km", "100")
+            frm.RB2.Checked = True
+            frm.cbo22.Text = "75R"
+            frm.RB1.Checked = True
             ClickLabel(frm.lblRailCond)
             frm.cboWear.Text = "8"
             ClickAnswering(frm.btnCompute)
@@ -109,19 +115,22 @@ Public Class Form2Tests
 
     ''' <summary>
     ''' WAG9H on 90R, SWR, UTS 72 fails at every speed down to 30 km/h (24.53): answered Y it
-    ''' ends there in red; answered N it stops after the first pass with no outcome shown. A 16 t
-    ''' BOXN on 90R, LWR, UTS 72 (limit 19.25) fails at 35 km/h (19.28) and fits at 30 (19.22).
+    ''' ends there in red, also from 52 km/h (47, ..., 32, 30); answered N it stops after the first
+    ''' pass with no outcome shown. A 16 t BOXN on 90R, LWR, UTS 72 (limit 19.25) fails at 35 km/h
+    ''' (19.28) and fits at 30 (19.22).
     ''' </summary>
     <Fact>
     Public Sub ReducedSpeedOutcomesAt30AndOnN()
-        Using frm = ShownForm("WAG9H", "90R", "SWR", "72", "1.Wooden/Metal", "50", "65")
-            Dim lstSeen = ClickAnswering(frm.btnCompute, "Y")
-            Assert.Equal("Rail Stresses: Stresses not within limits even at 30 km/h", lstSeen.Last())
-            Assert.Equal("30", frm.txtV2.Text)
-            AssertShown(24.534, frm.txtstrH25)
-            Assert.Equal("Stresses not within limits even at 30 km/h !", frm.lblCaution.Text)
-            Assert.Equal(Color.Red, frm.lblCaution.ForeColor)
-        End Using
+        For Each strSpeed In {"50", "52"}
+            Using frm = ShownForm("WAG9H", "90R", "SWR", "72", "1.Wooden/Metal", strSpeed, "65")
+                Dim lstSeen = ClickAnswering(frm.btnCompute, "Y")
+                Assert.Equal("Rail Stresses: Stresses not within limits even at 30 km/h", lstSeen.Last())
+                Assert.Equal("30", frm.txtV2.Text)
+                AssertShown(24.534, frm.txtstrH25)
+                Assert.Equal("Stresses not within limits even at 30 km/h !", frm.lblCaution.Text)
+                Assert.Equal(Color.Red, frm.lblCaution.ForeColor)
+            End Using
+        Next
         Using frm = ShownForm("WAG9H", "90R", "SWR", "72", "1.Wooden/Metal", "50", "65")
             Dim lstSeen = ClickAnswering(frm.btnCompute, "N")
             Assert.Single(lstSeen)
@@ -139,10 +148,10 @@ Public Class Form2Tests
         End Using
     End Sub
 
-    ''' <summary>Job 6: the BOXN load typed at the prompt is used and shown; "NO" keeps 22.9 t.</summary>
+    ''' <summary>Job 6: the BOXN load typed at the prompt is used and shown; "NO", or Cancel's empty reply, keeps 22.9 t.</summary>
     <Fact>
     Public Sub BoxnAxleLoadCanBeRevised()
-        For Each strAnswer In {"25", "NO"}
+        For Each strAnswer In {"25", "NO", ""}
             Using frm = ShownForm("BOXN", "90R", "FREE", "90", "1.Wooden/Metal", "80", "65")
                 Dim lstSeen = ClickAnswering(frm.btnCompute, strAnswer)
                 Assert.Equal("Change axle load?: BOXN Wagon Default axle load is 22.9 tonnes! Give Revised Value if you desire to change it", lstSeen.First())
@@ -158,15 +167,27 @@ Public Class Form2Tests
         Next
     End Sub
 
-    ''' <summary>Job 7: each missing input gives its message and leaves the inputs open.</summary>
+    ''' <summary>
+    ''' Job 7: each missing input gives its message and leaves the inputs open: a 75R left from MG is
+    ''' no BG section, and WDM1's table (SF1) ends at 130 km/h.
+    ''' </summary>
     <Fact>
     Public Sub MissingInputIsAskedForAndInputsStayOpen()
         Using frm = ShownForm("WDM1", "Rail Section", "LWR", "90", "1.Wooden/Metal", "")
+            frm.cbo22.Text = "75R"
             Assert.Equal({"Speed  not selected: Give Speed!"}, ClickAnswering(frm.btnCompute))
             frm.txtV.Text = "100"
             Assert.Equal({"Rail Section  not selected: Give Rail Section!"}, ClickAnswering(frm.btnCompute))
             frm.cbo21.Text = "52Kg"
             Assert.Equal({"You Forgot to give sleeper Spacing !: Repeat after giving Sleeper Spacing!"}, ClickAnswering(frm.btnCompute))
+            frm.txtSpacing.Text = "65"
+            frm.cboRSB.Text = ""
+            Assert.Equal({"Rolling Stock not selected: Give Rolling Stock!"}, ClickAnswering(frm.btnCompute))
+            frm.cboRSB.Text = "WDM1"
+            For Each strSpeed In {"135", "abc"}
+                frm.txtV.Text = strSpeed
+                Assert.Equal({"Speed out of range: Give Speed within the Impact Factor table!"}, ClickAnswering(frm.btnCompute))
+            Next
             Assert.True(frm.btnCompute.Enabled And frm.cbo21.Enabled And frm.RB1.Enabled)
             Assert.False(frm.txtV.ReadOnly Or frm.txtSpacing.ReadOnly)
             Assert.Equal("", frm.txtstrH15.Text)
@@ -197,7 +218,7 @@ Public Class Form2Tests
     Public Sub PrintMakesPdf()
         Using frm = ShownForm("WDM2(18.8t axle load)", "60Kg", "LWR", "90", "2.Concrete 1540 per km", "100")
             ClickAnswering(frm.btnCompute)
-            AssertPrintsPdf(frm.btnPrint)
+            AssertPrintsPdf(frm.btnPrint, frm.PrintDocument1)
         End Using
     End Sub
 
@@ -247,9 +268,13 @@ Public Class Form2Tests
         End Using
     End Sub
 
-    ''' <summary>52Kg rows: the default 5% and chosen 6% and 10% each give their own stresses.</summary>
+    ''' <summary>
+    ''' 52Kg rows: the default 5% (also when the wear box is shown but left at "Wear %") and chosen
+    ''' 6% and 10% each give their own stresses.
+    ''' </summary>
     <Theory>
     <InlineData("", 19.658, 19.055)>
+    <InlineData("Wear %", 19.658, 19.055)>
     <InlineData("6", 19.62, 19.51)>
     <InlineData("10", 19.904, 20.527)>
     Public Sub WearRowsOf52Kg(ByVal strWear As String, ByVal dblHead As Double, ByVal dblFoot As Double)
@@ -264,7 +289,10 @@ Public Class Form2Tests
         End Using
     End Sub
 
-    ''' <summary>MG uses its own moduli (50 / 250, 3 t) and the YDM4 table, whatever the sleeper box holds.</summary>
+    ''' <summary>
+    ''' MG uses its own moduli (50 / 250, 3 t) and the YDM4 table, whatever the sleeper box holds; YG, a
+    ''' steam locomotive as YP is, reads YP's table (.67 at 75 km/h).
+    ''' </summary>
     <Fact>
     Public Sub MeterGaugeUsesItsOwnModuli()
         Using frm = ShownForm("WDM1", "Rail Section", "LWR", "90", "2.Concrete 1540 per km", "75", "70")
@@ -277,6 +305,12 @@ Public Class Form2Tests
             AssertShown(10.648, frm.txtStrH11)
             AssertShown(18.476, frm.txtstrH15)
             AssertShown(18.194, frm.txtstrF15)
+            frm.btnReset.PerformClick()
+            frm.cboRSM.Text = "YG"
+            frm.cbo22.Text = "75R"
+            frm.txtSpacing.Text = "70"
+            ClickAnswering(frm.btnCompute)
+            Assert.Equal(".67", frm.txtIF1.Text)
         End Using
     End Sub
 End Class

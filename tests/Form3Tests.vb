@@ -35,7 +35,7 @@ Public Class Form3Tests
         Return frm
     End Function
 
-    ''' <summary>Job 11: Enter adds each axle to the grid and moves on; Over ends the entry.</summary>
+    ''' <summary>Job 11: Enter adds each axle to the grid and moves on, up to 20 axles; Over ends the entry.</summary>
     <Fact>
     Public Sub AxlesAreEnteredIntoTheGridUntilOver()
         Using frm As New Form3()
@@ -50,6 +50,12 @@ Public Class Form3Tests
             frm.btnEnter.PerformClick()
             Assert.Equal({"1", "20", "0"}, frm.Grid1.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)))
             Assert.Equal({"2", "22.5", "250"}, frm.Grid1.Rows(1).Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)))
+            For intAxle = 3 To 20
+                frm.txtAL.Text = "20"
+                frm.txtAS.Text = CStr(intAxle * 250)
+                frm.btnEnter.PerformClick()
+            Next
+            Assert.False(frm.btnEnter.Enabled)
             Assert.False(frm.btnCompute.Enabled)
             frm.btnOver.PerformClick()
             Assert.True(frm.btnCompute.Enabled)
@@ -60,7 +66,8 @@ Public Class Form3Tests
 
     ''' <summary>
     ''' Job 12: on BG "Speed Factor ?" asks; Yes offers the stock classes and the factor comes
-    ''' from the chosen class's table and is shown; No, or MG without asking, lets it be typed.
+    ''' from the chosen class's table and is shown; No, or MG without asking (also after a Yes on
+    ''' BG), lets it be typed.
     ''' </summary>
     <Fact>
     Public Sub SpeedFactorFromClassTableOrTyped()
@@ -80,11 +87,16 @@ Public Class Form3Tests
             Assert.True(frm.txtSF.Visible And Not frm.txtSF.ReadOnly And Not frm.cbo6.Visible)
             AssertShown(15.776, frm.txtstrH15)
         End Using
-        Using frm As New Form3()
-            frm.Show()
+        Using frm = ShownForm("Test wagon", "60Kg", "LWR", "100", "60", "16", "", "16", "250")
+            ClickAnswering(frm.btnSf, "Yes")
+            frm.cbo6.Text = "Coaching Stock"
             frm.RB2.Checked = True
+            frm.cbo22.Text = "90R"
             Assert.Empty(ClickAnswering(frm.btnSf))
             Assert.True(frm.txtSF.Visible And Not frm.txtSF.ReadOnly)
+            frm.txtSF.Text = "0.5"
+            ClickAnswering(frm.btnCompute)
+            Assert.Equal(".5", frm.txtIF1.Text)
         End Using
     End Sub
 
@@ -103,7 +115,10 @@ Public Class Form3Tests
         End Using
     End Sub
 
-    ''' <summary>Job 13: the five rows for the entered axles, with a chosen wear (52Kg at 7%), within limits.</summary>
+    ''' <summary>
+    ''' Job 13: the five rows for the entered axles, with a chosen wear (52Kg at 7%), within limits. A
+    ''' wear box shown but left at "wear %" gives the default 5%.
+    ''' </summary>
     <Fact>
     Public Sub ComputeWithEnteredAxlesWithinLimits()
         Using frm = ShownForm("Test wagon", "52Kg", "SWR", "100", "60", "20", "", "20", "200", "22", "900", "22", "1100")
@@ -121,6 +136,19 @@ Public Class Form3Tests
             Assert.Equal("Stresses within limits !", frm.lblCaution.Text)
             Assert.False(frm.btnCompute.Enabled Or frm.RB1.Enabled Or frm.cbo21.Enabled)
         End Using
+        Dim strDefault = ""
+        For Each strWear In {"", "wear %"}
+            Using frm = ShownForm("Test wagon", "52Kg", "SWR", "100", "60", "20", "", "20", "200")
+                If strWear <> "" Then
+                    ClickLabel(frm.lblRailCond)
+                    frm.cboWear.Text = strWear
+                End If
+                ClickAnswering(frm.btnSf, "No")
+                frm.txtSF.Text = "0.5"
+                ClickAnswering(frm.btnCompute)
+                If strWear = "" Then strDefault = frm.txtstrH15.Text Else Assert.Equal(strDefault, frm.txtstrH15.Text)
+            End Using
+        Next
     End Sub
 
     ''' <summary>MG, 60R, typed factor 0.5, LWR at UTS 72 (limit 19.25): 30.04 at the foot is not within limits.</summary>
@@ -139,7 +167,10 @@ Public Class Form3Tests
         End Using
     End Sub
 
-    ''' <summary>Job 14: a missing stock name, speed or spacing gives its message; nothing is locked.</summary>
+    ''' <summary>
+    ''' Job 14: a missing stock name, speed or spacing gives its message; nothing is locked. A speed
+    ''' outside the class's table (Bogie Freight Stock's ends at 100 km/h) has no factor.
+    ''' </summary>
     <Fact>
     Public Sub MissingInputIsAskedForAndNothingLocked()
         Using frm = ShownForm("", "60Kg", "LWR", "", "", "16", "", "16", "250")
@@ -151,13 +182,23 @@ Public Class Form3Tests
             frm.cbo21.Text = "Rail Section"
             frm.txtSpacing.Text = "60"
             Assert.Equal({"Rail Section not selected: Select Rail Section !"}, ClickAnswering(frm.btnCompute))
+            frm.cbo21.Text = "60Kg"
+            ClickAnswering(frm.btnSf, "Yes")
+            frm.cbo6.Text = "Bogie Freight Stock"
+            For Each strSpeed In {"110", "20"}
+                frm.txtV.Text = strSpeed
+                Assert.Equal({"Speed factor not found: Give Speed within the Speed factor table!"}, ClickAnswering(frm.btnCompute))
+            Next
             Assert.True(frm.btnCompute.Enabled And frm.RB1.Enabled And frm.cbo21.Enabled)
             Assert.False(frm.txtV.ReadOnly Or frm.txtSpacing.ReadOnly)
             Assert.Equal("", frm.txtstrH15.Text)
         End Using
     End Sub
 
-    ''' <summary>Job 15: Reset clears the grid to one row, restarts axle entry at 1 and disables Compute.</summary>
+    ''' <summary>
+    ''' Job 15: Reset clears the grid to one row, restarts axle entry at 1 and disables Compute; the
+    ''' speed and stock name are asked for again.
+    ''' </summary>
     <Fact>
     Public Sub ResetClearsAxlesAndResults()
         Using frm = ComputedWithTypedFactor()
@@ -169,6 +210,10 @@ Public Class Form3Tests
             Assert.False(frm.btnCompute.Enabled Or frm.btnPrint.Enabled)
             Assert.True(frm.RB1.Enabled And frm.cbo21.Enabled And Not frm.txtV.ReadOnly)
             Assert.Equal("", frm.txtstrH15.Text)
+            frm.txtAL.Text = "16"
+            frm.btnEnter.PerformClick()
+            frm.btnOver.PerformClick()
+            Assert.Equal({"Speed  not selected: Give Speed!", "Rolling Stock Name not Given: Define Rolling Stock Name!"}, ClickAnswering(frm.btnCompute))
         End Using
     End Sub
 
@@ -176,7 +221,7 @@ Public Class Form3Tests
     <Fact>
     Public Sub PrintMakesPdf()
         Using frm = ComputedWithTypedFactor()
-            AssertPrintsPdf(frm.btnPrint)
+            AssertPrintsPdf(frm.btnPrint, frm.PrintDocument1)
         End Using
     End Sub
 
