@@ -88,25 +88,25 @@ Partial Class Form2
         intP1 = 0
         intP2 = 0
         intP3 = 0
-        If Txtv.Text = "" Then
+        If txtV.Text = "" Then
             intP1 = MsgBox("Give Speed!", , "Speed  not selected")
             Return
         End If
         ' "Rail Section" is the placeholder Text set in the designer and by Reset. The section box
         ' of the chosen gauge, or with no gauge chosen either box, must differ from it.
-        If (Cbo21.Text = "Rail Section" And Not RB2.Checked) Or (Cbo22.Text = "Rail Section" And Not RB1.Checked) Then
+        If (cbo21.Text = "Rail Section" And Not RB2.Checked) Or (cbo22.Text = "Rail Section" And Not RB1.Checked) Then
             intP2 = MsgBox("Give Rail Section!", , "Rail Section  not selected")
             Return
         End If
         ' Val reads only a leading number, so "80kmph" gives 80 and text with no leading number
         ' gives 0.
-        sngV = Val(Txtv.Text)
-        strTRTY = Cbo3.Text
-        strUTS = Cbo4.Text
+        sngV = Val(txtV.Text)
+        strTRTY = cbo3.Text
+        strUTS = cbo4.Text
         If RB1.Checked Then
-            strRS = CboRSB.Text
+            strRS = cboRSB.Text
         ElseIf RB2.Checked Then
-            strRS = CboRSM.Text
+            strRS = cboRSM.Text
         End If
         Call Calculations()
         ' Calculations sets intP3 only when sleeper spacing, the rolling stock or a speed in its
@@ -118,15 +118,15 @@ Partial Class Form2
         btnReset.Enabled = True
         RB1.Enabled = False
         RB2.Enabled = False
-        Txtv.ReadOnly = True
-        CboRSB.Enabled = False
-        CboRSM.Enabled = False
-        Cbo21.Enabled = False
-        Cbo22.Enabled = False
-        Cbo3.Enabled = False
-        Cbo4.Enabled = False
-        Cbo5.Enabled = False
-        CboWear.Enabled = False
+        txtV.ReadOnly = True
+        cboRSB.Enabled = False
+        cboRSM.Enabled = False
+        cbo21.Enabled = False
+        cbo22.Enabled = False
+        cbo3.Enabled = False
+        cbo4.Enabled = False
+        cbo5.Enabled = False
+        cboWear.Enabled = False
         txtSpacing.ReadOnly = True
         btnCompute.Enabled = False
         lblRailCond.Enabled = False
@@ -138,10 +138,10 @@ Partial Class Form2
     ''' </summary>
     Private Sub Calculations()
         ' The label is hidden only after the user clicked it to choose a wear. Its visibility
-        ' therefore decides between CboWear and the default 5%, which also stands while CboWear
+        ' therefore decides between cboWear and the default 5%, which also stands while cboWear
         ' holds no number.
-        If lblRailCond.Visible = False And Val(CboWear.Text) <> 0 Then
-            sngPER = Val(CboWear.Text)
+        If lblRailCond.Visible = False And Val(cboWear.Text) <> 0 Then
+            sngPER = Val(cboWear.Text)
         Else
             sngPER = 5
         End If
@@ -149,15 +149,15 @@ Partial Class Form2
         ' Concrete sleepers fix sngUI, sngUE and the spacing, overriding any typed spacing.
         ' Wooden/metal keeps the value read just above.
         If RB1.Checked = True And RB1.Text = "BG" Then
-            If Cbo5.Text = "1.Wooden/Metal" Then
+            If cbo5.Text = "1.Wooden/Metal" Then
                 sngUI = 75
                 sngUE = 300
                 sngWI = 4
-            ElseIf Cbo5.Text = "2.Concrete 1540 per km" Then
+            ElseIf cbo5.Text = "2.Concrete 1540 per km" Then
                 sngUI = 125
                 sngUE = 425
                 sngWI = 4
-                If Cbo3.Text = "LWR" Then
+                If cbo3.Text = "LWR" Then
                     sngL = 65
                 Else
                     sngL = 68
@@ -165,7 +165,7 @@ Partial Class Form2
                 ' Written back so the screen, and so the printout, shows the spacing actually
                 ' used.
                 txtSpacing.Text = sngL
-            ElseIf Cbo5.Text = "3.Concrete 1660 per km" Then
+            ElseIf cbo5.Text = "3.Concrete 1660 per km" Then
                 sngUI = 135
                 sngUE = 540
                 sngWI = 4
@@ -481,8 +481,8 @@ Partial Class Form2
                 ' affect the result.
                 Me.lblRailCond.Visible = True
                 Me.lblWear.Visible = False
-                Me.CboWear.Visible = False
-                CboWear.Text = "wear %"
+                Me.cboWear.Visible = False
+                cboWear.Text = "wear %"
                 sngIXX = 1440
                 sngZT = 192.465
                 sngZB = 212.085
@@ -491,9 +491,9 @@ Partial Class Form2
                 sngHF = 9.909
                 sngZ3 = 96.323
                 sngZ4 = 47.031
-            ElseIf CBO21.Text = "52Kg" Then
+            ElseIf cbo21.Text = "52Kg" Then
                 ' Rows exist for whole wear percentages 5 to 10, matching the default 5 and
-                ' CboWear's list.
+                ' cboWear's list.
                 Select Case sngPER
                     Case 5
                         sngIXX = 1942.2
@@ -550,7 +550,7 @@ Partial Class Form2
                         sngZ3 = 146.8
                         sngZ4 = 43.86
                 End Select
-            ElseIf CBO21.Text = "60Kg" Then
+            ElseIf cbo21.Text = "60Kg" Then
                 Select Case sngPER
                     Case 5
                         sngIXX = 2749.5
@@ -610,7 +610,7 @@ Partial Class Form2
             End If
         End If
         If RB2.Checked = True And RB2.Text = "MG" Then
-            If CBO22.Text = "60R" Then
+            If cbo22.Text = "60R" Then
                 sngIXX = 609.111
                 sngZT = 103.824
                 sngZB = 109.728
@@ -619,7 +619,7 @@ Partial Class Form2
                 sngHF = 7.988
                 sngZ3 = 50.98
                 sngZ4 = 26.613
-            ElseIf CBO22.Text = "75R" Then
+            ElseIf cbo22.Text = "75R" Then
                 sngIXX = 950.004
                 sngZT = 143.352
                 sngZB = 152.496
@@ -628,7 +628,7 @@ Partial Class Form2
                 sngHF = 9.256
                 sngZ3 = 74.332
                 sngZ4 = 37.657
-            ElseIf CBO22.Text = "90R" Then
+            ElseIf cbo22.Text = "90R" Then
                 sngIXX = 1440
                 sngZT = 192.465
                 sngZB = 212.085
@@ -1236,14 +1236,14 @@ Partial Class Form2
 
     ''' <summary>
     ''' Wear can only be chosen on BG. Hiding this label is what Calculations reads as "use
-    ''' CboWear".
+    ''' cboWear".
     ''' </summary>
     Private Sub lblRailCond_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblRailCond.Click
         If RB2.Checked = True Then
             Exit Sub
         End If
         Me.lblWear.Visible = True
-        Me.CboWear.Visible = True
+        Me.cboWear.Visible = True
         Me.lblRailCond.Visible = False
     End Sub
 
@@ -1251,14 +1251,14 @@ Partial Class Form2
     ''' Checked is not tested, so this also runs when RB1 is being unchecked.
     ''' </summary>
     Private Sub RB1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RB1.CheckedChanged
-        CboRSB.Visible = True
-        CboRSM.Visible = False
+        cboRSB.Visible = True
+        cboRSM.Visible = False
         GB2.Visible = True
-        Cbo3.Visible = True
-        Cbo4.Visible = True
-        Cbo5.Visible = True
-        Cbo21.Visible = True
-        Cbo22.Visible = False
+        cbo3.Visible = True
+        cbo4.Visible = True
+        cbo5.Visible = True
+        cbo21.Visible = True
+        cbo22.Visible = False
         txtG.Text = "Broad Gauge"
 
     End Sub
@@ -1266,18 +1266,18 @@ Partial Class Form2
     ''' Also resets the wear choice, since wear is not used on MG.
     ''' </summary>
     Private Sub RB2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RB2.CheckedChanged
-        CboRSM.Visible = True
-        CboRSB.Visible = False
+        cboRSM.Visible = True
+        cboRSB.Visible = False
         GB2.Visible = True
-        Cbo3.Visible = True
-        Cbo4.Visible = True
-        Cbo5.Visible = False
-        Cbo22.Visible = True
-        Cbo21.Visible = False
+        cbo3.Visible = True
+        cbo4.Visible = True
+        cbo5.Visible = False
+        cbo22.Visible = True
+        cbo21.Visible = False
         lblRailCond.Visible = True
         lblWear.Visible = False
-        CboWear.Visible = False
-        CboWear.Text = "wear %"
+        cboWear.Visible = False
+        cboWear.Text = "wear %"
         txtG.Text = "Meter Gauge"
 
     End Sub
@@ -1350,8 +1350,8 @@ Partial Class Form2
         Me.txtStrF23.Visible = False
         Me.lblRailCond.Visible = True
         Me.lblWear.Visible = False
-        Me.CboWear.Visible = False
-        Me.CboWear.Text = "Wear %"
+        Me.cboWear.Visible = False
+        Me.cboWear.Text = "Wear %"
         btnPrint.Enabled = False
         btnClose.Enabled = False
         btnReset.Enabled = False
@@ -1362,17 +1362,17 @@ Partial Class Form2
         Me.RB1.Enabled = True
         Me.RB2.Enabled = True
         Me.txtV.ReadOnly = False
-        Me.CboRSB.Enabled = True
-        Me.CboRSM.Enabled = True
-        Me.Cbo21.Enabled = True
-        Me.Cbo21.Text = "Rail Section"
-        Me.Cbo22.Enabled = True
-        Me.Cbo22.Text = "Rail Section"
+        Me.cboRSB.Enabled = True
+        Me.cboRSM.Enabled = True
+        Me.cbo21.Enabled = True
+        Me.cbo21.Text = "Rail Section"
+        Me.cbo22.Enabled = True
+        Me.cbo22.Text = "Rail Section"
 
-        Me.Cbo3.Enabled = True
-        Me.Cbo4.Enabled = True
-        Me.Cbo5.Enabled = True
-        Me.CboWear.Enabled = True
+        Me.cbo3.Enabled = True
+        Me.cbo4.Enabled = True
+        Me.cbo5.Enabled = True
+        Me.cboWear.Enabled = True
         Me.txtSpacing.ReadOnly = False
         Me.btnCompute.Enabled = True
         Me.lblRailCond.Enabled = True
