@@ -254,7 +254,7 @@ Public Class Form3
         sngB2 = (Math.Sqrt(Math.Sqrt(sngUE / (4 * sngE * sngIXX))))
 
         'Calculation of AL,W, P1 & P2 
-        For Me.intI = 1 To intN
+        For intI = 1 To intN
             ' The wheel load on one rail is half the axle load times (1 + impact factor). For
             ' example, axle load 20 with IF 0.5 gives 15.
             sngW(intI) = 0.5 * (sngAL(intI)) * (1 + sngIF)
@@ -262,7 +262,7 @@ Public Class Form3
 
         ' Load up to sngWI goes to P1, which is spread with sngB1. Only the excess goes to P2,
         ' which uses sngB2. For example, W 15 with WI 4 gives P1 4 and P2 11.
-        For Me.intI = 1 To intN
+        For intI = 1 To intN
             If sngW(intI) <= sngWI Then
                 sngP1(intI) = sngW(intI)
                 sngP2(intI) = 0
@@ -273,10 +273,10 @@ Public Class Form3
         Next intI
 
         'TV Anallysis
-        For Me.intI = 1 To intN
+        For intI = 1 To intN
             sngTVI(intI) = 0
             sngTVE(intI) = 0
-            For Me.intJ = 1 To intN
+            For intJ = 1 To intN
                 sngX5(intI, intJ) = Math.Abs(sngX(intJ) - sngX(intI))
                 ' Every wheel adds P·e^(−βx)(cos βx − sin βx) at each wheel position. At x = 0 the
                 ' wheel's own load counts in full. The ×1000 scaling carries through to the
@@ -296,7 +296,7 @@ Public Class Form3
         ' sngX1 holds the gap to the previous axle. A gap wider than 6·X1 raises the current
         ' wheel's value by 10%, and a gap within it raises the previous wheel's value. The same
         ' value can be raised on more than one pass.
-        For Me.intI = 2 To intN - 1
+        For intI = 2 To intN - 1
             sngX1(intI) = (Math.Abs(sngX(intI) - sngX(intI - 1)))
             If sngX1(intI) > (6 * sngX1I) Then sngTVI(intI) = 1.1 * sngTVI(intI)
             If sngX1(intI - 1) <= (6 * sngX1I) Then sngTVI(intI - 1) = 1.1 * sngTVI(intI - 1)
@@ -307,7 +307,7 @@ Public Class Form3
         If (sngX1(intN) > (6 * sngX1I) Or sngX1(intN - 1) <= (6 * sngX1I)) Then sngTVI(intN - 1) = 1.1 * sngTVI(intN - 1)  'For Rails
         If (sngX1(intN) > (6 * sngX1E) Or sngX1(intN - 1) <= (6 * sngX1E)) Then sngTVE(intN - 1) = 1.1 * sngTVE(intN - 1) 'For Rails
 
-        For Me.intI = 1 To intN
+        For intI = 1 To intN
             sngTV(intI) = sngTVI(intI) + sngTVE(intI)
             ' The moment under each wheel is TV/(4β) for each modulus, and the two are added.
             sngBM(intI) = (sngTVI(intI) / (4 * sngB1)) + (sngTVE(intI) / (4 * sngB2))
@@ -316,7 +316,7 @@ Public Class Form3
         'Find Max TV & Bending Moment
         sngMAXBM = sngBM(1)
         sngMAXTV = sngTV(1)
-        For Me.intI = 2 To intN
+        For intI = 2 To intN
             If sngMAXBM <= sngBM(intI) Then sngMAXBM = sngBM(intI)
             If sngMAXTV <= sngTV(intI) Then sngMAXTV = sngTV(intI)
         Next intI
@@ -334,7 +334,7 @@ Public Class Form3
 
         'Find max AL 
         sngMAXAL = sngAL(1)
-        For Me.intI = 2 To intN
+        For intI = 2 To intN
             If sngMAXAL <= sngAL(intI) Then sngMAXAL = sngAL(intI)
         Next intI
 
