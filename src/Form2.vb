@@ -109,9 +109,9 @@ Partial Class Form2
             strRS = cboRSM.Text
         End If
         Call Calculations()
-        ' Calculations sets intP3 only when sleeper spacing, the rolling stock or a speed in its
-        ' impact table is missing. MsgBox with the default button returns OK, which is 1.
-        If intP3 = 1 Then Return
+        ' Calculations sets intP3 to its MsgBox's Ok only when sleeper spacing, the rolling stock or
+        ' a speed in its impact table is missing.
+        If intP3 = MsgBoxResult.Ok Then Return
         ' Reached only after a completed calculation; Reset undoes this lock.
         btnPrint.Enabled = True
         btnClose.Enabled = True

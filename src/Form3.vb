@@ -36,8 +36,8 @@ Public Class Form3
 
     Private Sub btnCompute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCompute.Click
         strRS = txtStock.Text
-        ' The flags are cleared on each click. MsgBox with OkOnly returns 1, so a flag of 1 marks
-        ' missing input.
+        ' The flags are cleared on each click. A flag that holds the Ok of its MsgBox marks missing
+        ' input.
         intP1 = 0 : intP2 = 0 : intP3 = 0 : intP4 = 0 : intP5 = 0
 
         If txtV.Text = "" Then
@@ -66,13 +66,13 @@ Public Class Form3
         ' strUTS is later matched against "72" and "90" exactly.
         strUTS = cbo4.Text
 
-        If intP1 = 1 Then Exit Sub
+        If intP1 = MsgBoxResult.Ok Then Exit Sub
 
-        If intP2 = 1 Then Exit Sub
-        If intP3 = 1 Then Exit Sub
+        If intP2 = MsgBoxResult.Ok Then Exit Sub
+        If intP3 = MsgBoxResult.Ok Then Exit Sub
 
         Call Calculations()
-        If intP5 = 1 Then Exit Sub
+        If intP5 = MsgBoxResult.Ok Then Exit Sub
         btnPrint.Enabled = True
         btnClose.Enabled = True
         btnReset.Enabled = True
@@ -192,8 +192,8 @@ Public Class Form3
             intP5 = MsgBox("Repeat after giving Sleeper Spacing!", MsgBoxStyle.OkOnly, "You Forgot to give sleeper Spacing !")
         End If
 
-        ' intP5 = 1 tells btnCompute_Click to stop before locking the inputs.
-        If intP5 = 1 Then Exit Sub
+        ' intP5 = Ok tells btnCompute_Click to stop before locking the inputs.
+        If intP5 = MsgBoxResult.Ok Then Exit Sub
 
         ' MG moduli are set here, after the spacing check. A blank spacing therefore stops MG
         ' before they are used.
@@ -210,10 +210,10 @@ Public Class Form3
         Call Rail_Sec_Properties()
 
         strStock = txtStock.Text
-        ' intP6 holds the btnSf MsgBox result. 6 is Yes, meaning the factor comes from the rolling
+        ' intP6 holds the btnSf MsgBox result. Yes means the factor comes from the rolling
         ' stock tables, so the cbo6 choice replaces the name typed in txtStock for the Select
         ' Case.
-        If intP6 = 6 Then strRS = cbo6.Text
+        If intP6 = MsgBoxResult.Yes Then strRS = cbo6.Text
         ' Cleared so the slots the chosen table does not fill read 0, not an earlier table's factor.
         ReDim sngSF(35)
         Select Case strRS
@@ -228,7 +228,7 @@ Public Class Form3
 
         End Select
 
-        If intP6 = 6 Then
+        If intP6 = MsgBoxResult.Yes Then
             ' The table index is speed/5 − 5, so 100 km/h reads sngSF(15) and 50 km/h reads
             ' sngSF(5). VB rounds the Single result to the nearest integer (halves to even), so
             ' slots 1 to 35 hold speeds above 27.5 and below 202.5; a speed outside them or the
@@ -243,7 +243,7 @@ Public Class Form3
         End If
 
         ' For direct entry the typed value in txtSF is used as the impact factor.
-        If intP6 <> 6 Then
+        If intP6 <> MsgBoxResult.Yes Then
             sngIF = Val(txtSF.Text)
             txtIF1.Text = Format((sngIF), "##.##")
         End If
@@ -412,17 +412,16 @@ Public Class Form3
     Private Sub btnSf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSf.Click
 
         If RB2.Checked = False Then
-            ' MsgBox with YesNo returns 6 for Yes and 7 for No. Meter Gauge skips the question and
-            ' always uses direct entry.
+            ' Meter Gauge skips the question and always uses direct entry.
             intP6 = MsgBox("Select Speed factors based on C-100", MsgBoxStyle.YesNo, "Speed factors from graph or Direct entry ?")
-            If intP6 = 6 Then
+            If intP6 = MsgBoxResult.Yes Then
                 btnSf.Text = "Select Rolling Stock ?"
                 cbo6.Visible = True
                 cbo6.Focus()
                 txtSF.Visible = False
             End If
         End If
-        If intP6 <> 6 Or RB2.Checked = True Then
+        If intP6 <> MsgBoxResult.Yes Or RB2.Checked = True Then
             txtSF.ReadOnly = False
             txtSF.Visible = True
             txtSF.Focus()
