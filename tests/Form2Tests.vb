@@ -22,7 +22,7 @@ Public Class Form2Tests
         Return frm
     End Function
 
-    ''' <summary>Job 2: the gauge chooses the stock list, the sections and what else is shown.</summary>
+    ''' <summary>The gauge chooses the stock list, the sections and what else is shown.</summary>
     <Fact>
     Public Sub GaugeShowsItsStockSectionsAndSleepers()
         Using frm As New Form2()
@@ -47,7 +47,7 @@ Public Class Form2Tests
     End Sub
 
     ''' <summary>
-    ''' Job 3: a chosen wear sets the 60Kg values; 90R has one set and hides the choice, and a 75R
+    ''' A chosen wear sets the 60Kg values; 90R has one set and hides the choice, and a 75R
     ''' chosen on MG before going back to BG does not replace it.
     ''' </summary>
     <Fact>
@@ -74,7 +74,7 @@ Public Class Form2Tests
         End Using
     End Sub
 
-    ''' <summary>Job 4: the five rows, impact factor, message and caution for a fitting run.</summary>
+    ''' <summary>The five rows, impact factor, message and caution for a fitting run.</summary>
     <Fact>
     Public Sub ComputeShowsStressesWithinLimits()
         Using frm = ShownForm("WDM2(18.8t axle load)", "60Kg", "LWR", "90", "2.Concrete 1540 per km", "100", "50")
@@ -93,7 +93,7 @@ Public Class Form2Tests
     End Sub
 
     ''' <summary>
-    ''' Job 5: WDG4 on 90R, SWR, UTS 72 (limit 24.25) fails at 100 km/h (25.72); answered Y it
+    ''' WDG4 on 90R, SWR, UTS 72 (limit 24.25) fails at 100 km/h (25.72); answered Y it
     ''' steps down to 45 km/h, the first speed that fits (24.13; 50 km/h gives 24.36).
     ''' </summary>
     <Fact>
@@ -148,7 +148,7 @@ Public Class Form2Tests
         End Using
     End Sub
 
-    ''' <summary>Job 6: the BOXN load typed at the prompt is used and shown; "NO", or Cancel's empty reply, keeps 22.9 t.</summary>
+    ''' <summary>The BOXN load typed at the prompt is used and shown; "NO", or Cancel's empty reply, keeps 22.9 t.</summary>
     <Fact>
     Public Sub BoxnAxleLoadCanBeRevised()
         For Each strAnswer In {"25", "NO", ""}
@@ -168,7 +168,7 @@ Public Class Form2Tests
     End Sub
 
     ''' <summary>
-    ''' Job 7: each missing input gives its message and leaves the inputs open: a 75R left from MG is
+    ''' Each missing input gives its message and leaves the inputs open: a 75R left from MG is
     ''' no BG section, and WDM1's table (SF1) ends at 130 km/h.
     ''' </summary>
     <Fact>
@@ -194,7 +194,7 @@ Public Class Form2Tests
         End Using
     End Sub
 
-    ''' <summary>Job 8: a compute locks the inputs; Reset clears the results and unlocks them.</summary>
+    ''' <summary>A compute locks the inputs; Reset clears the results and unlocks them.</summary>
     <Fact>
     Public Sub ComputeLocksInputsAndResetUnlocks()
         Using frm = ShownForm("WDM2(18.8t axle load)", "60Kg", "LWR", "90", "2.Concrete 1540 per km", "100")
@@ -213,7 +213,7 @@ Public Class Form2Tests
         End Using
     End Sub
 
-    ''' <summary>Job 9: Print after a compute prints the captured form to the chosen (PDF) printer.</summary>
+    ''' <summary>Print after a compute prints the captured form to the chosen (PDF) printer.</summary>
     <Fact>
     Public Sub PrintMakesPdf()
         Using frm = ShownForm("WDM2(18.8t axle load)", "60Kg", "LWR", "90", "2.Concrete 1540 per km", "100")
@@ -222,7 +222,7 @@ Public Class Form2Tests
         End Using
     End Sub
 
-    ''' <summary>Job 10: the time box shows the date and time each second; Close closes the form.</summary>
+    ''' <summary>The time box shows the date and time each second; Close closes the form.</summary>
     <Fact>
     Public Sub ClockTicksAndCloseCloses()
         Dim frm As New Form2()

@@ -35,7 +35,7 @@ Public Class Form3Tests
         Return frm
     End Function
 
-    ''' <summary>Job 11: Enter adds each axle to the grid and moves on, up to 20 axles; Over ends the entry.</summary>
+    ''' <summary>Enter adds each axle to the grid and moves on, up to 20 axles; Over ends the entry.</summary>
     <Fact>
     Public Sub AxlesAreEnteredIntoTheGridUntilOver()
         Using frm As New Form3()
@@ -65,7 +65,7 @@ Public Class Form3Tests
     End Sub
 
     ''' <summary>
-    ''' Job 12: on BG "Speed Factor ?" asks; Yes offers the stock classes and the factor comes
+    ''' On BG "Speed Factor ?" asks; Yes offers the stock classes and the factor comes
     ''' from the chosen class's table and is shown; No, or MG without asking (also after a Yes on
     ''' BG), lets it be typed.
     ''' </summary>
@@ -116,7 +116,7 @@ Public Class Form3Tests
     End Sub
 
     ''' <summary>
-    ''' Job 13: the five rows for the entered axles, with a chosen wear (52Kg at 7%), within limits. A
+    ''' The five rows for the entered axles, with a chosen wear (52Kg at 7%), within limits. A
     ''' wear box shown but left at "wear %" gives the default 5%.
     ''' </summary>
     <Fact>
@@ -168,7 +168,7 @@ Public Class Form3Tests
     End Sub
 
     ''' <summary>
-    ''' Job 14: a missing stock name, speed or spacing gives its message; nothing is locked. A speed
+    ''' A missing stock name, speed or spacing gives its message; nothing is locked. A speed
     ''' outside the class's table (Bogie Freight Stock's ends at 100 km/h) has no factor.
     ''' </summary>
     <Fact>
@@ -196,7 +196,7 @@ Public Class Form3Tests
     End Sub
 
     ''' <summary>
-    ''' Job 15: Reset clears the grid to one row, restarts axle entry at 1 and disables Compute; the
+    ''' Reset clears the grid to one row, restarts axle entry at 1 and disables Compute; the
     ''' speed and stock name are asked for again.
     ''' </summary>
     <Fact>
@@ -217,7 +217,7 @@ Public Class Form3Tests
         End Using
     End Sub
 
-    ''' <summary>Job 15: Print after a compute prints the captured form to the chosen (PDF) printer.</summary>
+    ''' <summary>Print after a compute prints the captured form to the chosen (PDF) printer.</summary>
     <Fact>
     Public Sub PrintMakesPdf()
         Using frm = ComputedWithTypedFactor()
@@ -225,7 +225,7 @@ Public Class Form3Tests
         End Using
     End Sub
 
-    ''' <summary>Job 15: the time box shows the date and time each second; Close closes the form.</summary>
+    ''' <summary>The time box shows the date and time each second; Close closes the form.</summary>
     <Fact>
     Public Sub ClockTicksAndCloseCloses()
         Dim frm As New Form3()

@@ -1,7 +1,7 @@
 Public Class StartTests
 
     ''' <summary>
-    ''' Job 1: the program starts on Form1; its buttons open Form2 and Form3 with their
+    ''' The program starts on Form1; its buttons open Form2 and Form3 with their
     ''' permissible stresses; closing either returns to Form1; closing Form1 ends the run.
     ''' </summary>
     <Fact>
