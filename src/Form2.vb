@@ -644,7 +644,8 @@ Partial Class Form2
     ''' <summary>
     ''' Sets intN, the axle loads in sngAL, the axle positions in sngX measured from the first axle,
     ''' and the impact table. Each SF routine writes only its own slots, so the top usable speed is
-    ''' 130 km/h for SF1, 105 for SF2, 100 for SF3, 140 for SF4 and 100 for the inline MG tables.
+    ''' 130 km/h for SF1, 105 for SF2, 100 for SF3, 140 for SF4, 100 for SF5 and 100 for YDM4/YDM4A's
+    ''' inline table.
     ''' </summary>
     Private Sub Rolling_Stock_Details()
         If RB1.Checked = True Then
@@ -1096,21 +1097,7 @@ Partial Class Form2
                     sngX(4) = 490.2
                     sngX(5) = 642.6
                     sngX(6) = 906.8
-                    sngSF(1) = 0.44
-                    sngSF(2) = 0.47
-                    sngSF(3) = 0.48
-                    sngSF(4) = 0.5
-                    sngSF(5) = 0.53
-                    sngSF(6) = 0.55
-                    sngSF(7) = 0.58
-                    sngSF(8) = 0.6
-                    sngSF(9) = 0.64
-                    sngSF(10) = 0.67
-                    sngSF(11) = 0.7
-                    sngSF(12) = 0.75
-                    sngSF(13) = 0.8
-                    sngSF(14) = 0.85
-                    sngSF(15) = 0.92
+                    Call SF5()
                 Case "YG"
                     intN = 6
                     sngAL(1) = 6.9
@@ -1125,22 +1112,7 @@ Partial Class Form2
                     sngX(4) = 502.95
                     sngX(5) = 640.1
                     sngX(6) = 899.2
-                    ' Steam locomotives share a table (WP and WG both use SF2), so YG takes YP's.
-                    sngSF(1) = 0.44
-                    sngSF(2) = 0.47
-                    sngSF(3) = 0.48
-                    sngSF(4) = 0.5
-                    sngSF(5) = 0.53
-                    sngSF(6) = 0.55
-                    sngSF(7) = 0.58
-                    sngSF(8) = 0.6
-                    sngSF(9) = 0.64
-                    sngSF(10) = 0.67
-                    sngSF(11) = 0.7
-                    sngSF(12) = 0.75
-                    sngSF(13) = 0.8
-                    sngSF(14) = 0.85
-                    sngSF(15) = 0.92
+                    Call SF5()
 
             End Select
         End If
@@ -1232,6 +1204,26 @@ Partial Class Form2
         sngSF(22) = 0.54
         sngSF(23) = 0.52
 
+    End Sub
+    ''' <summary>
+    ''' Meter gauge steam locomotives, YP and YG, share this table, as WP and WG share SF2.
+    ''' </summary>
+    Private Sub SF5()
+        sngSF(1) = 0.44
+        sngSF(2) = 0.47
+        sngSF(3) = 0.48
+        sngSF(4) = 0.5
+        sngSF(5) = 0.53
+        sngSF(6) = 0.55
+        sngSF(7) = 0.58
+        sngSF(8) = 0.6
+        sngSF(9) = 0.64
+        sngSF(10) = 0.67
+        sngSF(11) = 0.7
+        sngSF(12) = 0.75
+        sngSF(13) = 0.8
+        sngSF(14) = 0.85
+        sngSF(15) = 0.92
     End Sub
 
     ''' <summary>
